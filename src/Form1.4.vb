@@ -287,9 +287,9 @@ Partial Public Class Form1
             jieqiYear = Int16.Parse(ComboBoxY1.Text) - 1900
             jieqiMonth = (Int16.Parse(ComboBoxM1.Text) - 1) * 2 - 1
         Else
-            jieqiYear = Int16.Parse(ComboBoxY1.Text) - 1900 - 1
-            ' Before the year's change, the previous year's row is used. January wraps to index
-            ' 23.
+            jieqiYear = Int16.Parse(ComboBoxY1.Text) - 1900 - IIf(Int16.Parse(ComboBoxM1.Text) = 1, 1, 0)
+            ' Before the year's change, January uses the previous year's row, where it wraps to
+            ' index 23, this January's 小寒. February uses this year's 立春 at index 1.
             jieqiMonth = ((24 + Int16.Parse(ComboBoxM1.Text) - 1) * 2 - 1) Mod 24
         End If
         yearJieqiMonth = jieQi(jieqiYear, jieqiMonth).Substring(0, 2)
@@ -383,8 +383,9 @@ Partial Public Class Form1
         End Try
 
         ' For example 2024-01-01: (15 + 30 + 6 + 1 + 9) Mod 60 = 1, which is 甲子. 2024-02-01 gives
-        ' 32, which is 乙未.
-        getday = ((((newyear - 1900) * 5) Mod 60) + ((newyear - 1900) \ 4) + gongjia + hour + 9 - extra) Mod 60
+        ' 32, which is 乙未. The added 60 keeps the sum above 0 after the 30 is taken off, since
+        ' Mod keeps the sign.
+        getday = ((((newyear - 1900) * 5) Mod 60) + ((newyear - 1900) \ 4) + gongjia + hour + 9 + 60 - extra) Mod 60
         dayTengunNum = IIf(getday Mod 10 = 0, 10, getday Mod 10)
         dayTengun = Tengun(getday Mod 10)
         dayDigiNum = IIf(getday Mod 12 = 0, 12, getday Mod 12)
