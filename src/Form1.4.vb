@@ -119,12 +119,12 @@ Partial Public Class Form1
         Dim jieyearN As Int16
         Dim guinganN As Integer
         currentTime = Nothing
-        currentTime = Date.Parse(ComboBoxM1.Text & "/" & ComboBoxD1.Text & "/" & ComboBoxY1.Text & " " & ComboBoxH1.Text & ":" & ComboBoxMin1.Text & ":" & ComboBoxS1.Text)
+        currentTime = Date.Parse(ComboBoxM1.Text & "/" & ComboBoxD1.Text & "/" & ComboBoxY1.Text & " " & ComboBoxH1.Text & ":" & ComboBoxMin1.Text & ":" & ComboBoxS1.Text, System.Globalization.CultureInfo.InvariantCulture)
         comboBoxTime = Nothing
         ' Each jieQi entry is "MMDDhhmmss". The row is year-1900, so the chosen year must fall
-        ' inside the table. The date is assembled as month/day/year, so Date.Parse must read that
-        ' order in the current culture.
-        comboBoxTime = Date.Parse(jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(0, 2) & "/" & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(2, 2) & "/" & ComboBoxY1.Text & " " & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(4, 2) & ":" & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(6, 2) & ":" & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(8, 2))
+        ' inside the table. The date is assembled as month/day/year, so Date.Parse reads it with
+        ' the invariant culture, whatever the user's regional setting.
+        comboBoxTime = Date.Parse(jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(0, 2) & "/" & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(2, 2) & "/" & ComboBoxY1.Text & " " & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(4, 2) & ":" & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(6, 2) & ":" & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(8, 2), System.Globalization.CultureInfo.InvariantCulture)
         If Date.Compare(currentTime, comboBoxTime) > 0 Then
             jieyearN = Int16.Parse(ComboBoxY1.Text)
         Else
@@ -156,9 +156,9 @@ Partial Public Class Form1
         Dim currentTime, comboBoxTime, TTime As Date
         TTime = Nothing
         currentTime = Nothing
-        currentTime = Date.Parse(ComboBoxM1.Text & "/" & ComboBoxD1.Text & "/" & ComboBoxY1.Text & " " & ComboBoxH1.Text & ":" & ComboBoxMin1.Text & ":" & ComboBoxS1.Text)
+        currentTime = Date.Parse(ComboBoxM1.Text & "/" & ComboBoxD1.Text & "/" & ComboBoxY1.Text & " " & ComboBoxH1.Text & ":" & ComboBoxMin1.Text & ":" & ComboBoxS1.Text, System.Globalization.CultureInfo.InvariantCulture)
         comboBoxTime = Nothing
-        comboBoxTime = Date.Parse(jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(0, 2) & "/" & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(2, 2) & "/" & ComboBoxY1.Text & " " & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(4, 2) & ":" & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(6, 2) & ":" & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(8, 2))
+        comboBoxTime = Date.Parse(jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(0, 2) & "/" & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(2, 2) & "/" & ComboBoxY1.Text & " " & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(4, 2) & ":" & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(6, 2) & ":" & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(8, 2), System.Globalization.CultureInfo.InvariantCulture)
         If Date.Compare(currentTime, comboBoxTime) > 0 Then
             jieqiYear = Int16.Parse(ComboBoxY1.Text) - 1900
             jieqiMonth = (Int16.Parse(ComboBoxM1.Text) - 1) * 2 - 1
@@ -172,7 +172,7 @@ Partial Public Class Form1
         yearJieqiMin = jieQi(jieqiYear, jieqiMonth).Substring(6, 2)
         yearJieqiSec = jieQi(jieqiYear, jieqiMonth).Substring(8, 2)
 
-        TTime = Date.Parse(yearJieqiMonth & "/" & yearJieqiDay & "/" & ComboBoxY1.Text & " " & yearJieqiHour & ":" & yearJieqiMin & ":" & yearJieqiSec)
+        TTime = Date.Parse(yearJieqiMonth & "/" & yearJieqiDay & "/" & ComboBoxY1.Text & " " & yearJieqiHour & ":" & yearJieqiMin & ":" & yearJieqiSec, System.Globalization.CultureInfo.InvariantCulture)
 
         If (Date.Compare(currentTime, TTime) > 0) Then
             jieN = Integer.Parse(ComboBoxM1.Text) - 1
@@ -280,9 +280,9 @@ Partial Public Class Form1
         Dim currentTime, comboBoxTime, TTime As Date
         TTime = Nothing
         currentTime = Nothing
-        currentTime = Date.Parse(ComboBoxM1.Text & "/" & ComboBoxD1.Text & "/" & ComboBoxY1.Text & " " & ComboBoxH1.Text & ":" & ComboBoxMin1.Text & ":" & ComboBoxS1.Text)
+        currentTime = Date.Parse(ComboBoxM1.Text & "/" & ComboBoxD1.Text & "/" & ComboBoxY1.Text & " " & ComboBoxH1.Text & ":" & ComboBoxMin1.Text & ":" & ComboBoxS1.Text, System.Globalization.CultureInfo.InvariantCulture)
         comboBoxTime = Nothing
-        comboBoxTime = Date.Parse(jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(0, 2) & "/" & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(2, 2) & "/" & ComboBoxY1.Text & " " & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(4, 2) & ":" & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(6, 2) & ":" & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(8, 2))
+        comboBoxTime = Date.Parse(jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(0, 2) & "/" & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(2, 2) & "/" & ComboBoxY1.Text & " " & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(4, 2) & ":" & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(6, 2) & ":" & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(8, 2), System.Globalization.CultureInfo.InvariantCulture)
         If Date.Compare(currentTime, comboBoxTime) > 0 Then
             jieqiYear = Int16.Parse(ComboBoxY1.Text) - 1900
             jieqiMonth = (Int16.Parse(ComboBoxM1.Text) - 1) * 2 - 1
@@ -299,7 +299,7 @@ Partial Public Class Form1
         yearJieqiSec = jieQi(jieqiYear, jieqiMonth).Substring(8, 2)
 
 
-        TTime = Date.Parse(yearJieqiMonth & "/" & yearJieqiDay & "/" & ComboBoxY1.Text & " " & yearJieqiHour & ":" & yearJieqiMin & ":" & yearJieqiSec)
+        TTime = Date.Parse(yearJieqiMonth & "/" & yearJieqiDay & "/" & ComboBoxY1.Text & " " & yearJieqiHour & ":" & yearJieqiMin & ":" & yearJieqiSec, System.Globalization.CultureInfo.InvariantCulture)
 
         ' 2024-03 after the entry gives (24-8) Mod 12 = 4, which is 卯. Before it the result is 3,
         ' which is 寅.

@@ -50,11 +50,11 @@ Partial Public Class Form1
             xDate = New System.DateTime
             lDate = New System.DateTime
 
-            ' DateTime.Parse uses the current culture, so this month-first string only parses
-            ' correctly where M/d/yyyy is accepted.
+            ' This string is month-first, so DateTime.Parse reads it with the invariant culture,
+            ' whatever the user's regional setting.
             Dim dateParts As String() = {Me.ComboBoxM1.Text, "/", Me.ComboBoxD1.Text, "/", Me.ComboBoxY1.Text, " ", Me.ComboBoxH1.Text, ":", Me.ComboBoxMin1.Text, ":", Me.ComboBoxS1.Text}
 
-            lDate = System.DateTime.Parse(String.Concat(dateParts))
+            lDate = System.DateTime.Parse(String.Concat(dateParts), System.Globalization.CultureInfo.InvariantCulture)
             LiChun = New System.DateTime
             LiXia = New System.DateTime
             LiQiu = New System.DateTime
@@ -68,33 +68,33 @@ Partial Public Class Form1
             ' Time_Combobox. For example, "0204103000" becomes "02/04/<year> 10:30:00".
             Dim jqParts As String() = {Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 1).Substring(0, 2), "/", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 1).Substring(2, 2), "/", Me.ComboBoxY1.Text, " ", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 1).Substring(4, 2), ":", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 1).Substring(6, 2), ":", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 1).Substring(8, 2)}
 
-            LiChun = DateTime.Parse(String.Concat(jqParts))
+            LiChun = DateTime.Parse(String.Concat(jqParts), System.Globalization.CultureInfo.InvariantCulture)
             jqParts = New String() {Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 7).Substring(0, 2), "/", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 7).Substring(2, 2), "/", Me.ComboBoxY1.Text, " ", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 7).Substring(4, 2), ":", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 7).Substring(6, 2), ":", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 7).Substring(8, 2)}
 
-            LiXia = DateTime.Parse(String.Concat(jqParts))
+            LiXia = DateTime.Parse(String.Concat(jqParts), System.Globalization.CultureInfo.InvariantCulture)
             jqParts = New String() {Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 13).Substring(0, 2), "/", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 13).Substring(2, 2), "/", Me.ComboBoxY1.Text, " ", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 13).Substring(4, 2), ":", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 13).Substring(6, 2), ":", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 13).Substring(8, 2)}
 
-            LiQiu = DateTime.Parse(String.Concat(jqParts))
+            LiQiu = DateTime.Parse(String.Concat(jqParts), System.Globalization.CultureInfo.InvariantCulture)
             jqParts = New String() {Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 19).Substring(0, 2), "/", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 19).Substring(2, 2), "/", Me.ComboBoxY1.Text, " ", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 19).Substring(4, 2), ":", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 19).Substring(6, 2), ":", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 19).Substring(8, 2)}
 
-            LiDong = DateTime.Parse(String.Concat(jqParts))
+            LiDong = DateTime.Parse(String.Concat(jqParts), System.Globalization.CultureInfo.InvariantCulture)
             ' The Qian dates are parsed from the same entries as LiChun to LiDong and moved 18
             ' days earlier. The 18 days before each season start count as long summer.
             jqParts = New String() {Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 1).Substring(0, 2), "/", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 1).Substring(2, 2), "/", Me.ComboBoxY1.Text, " ", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 1).Substring(4, 2), ":", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 1).Substring(6, 2), ":", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 1).Substring(8, 2)}
 
-            Dim tTa As System.DateTime = System.DateTime.Parse(String.Concat(jqParts))
+            Dim tTa As System.DateTime = System.DateTime.Parse(String.Concat(jqParts), System.Globalization.CultureInfo.InvariantCulture)
             LiChunQian = tTa.AddDays(-18)
             jqParts = New String() {Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 7).Substring(0, 2), "/", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 7).Substring(2, 2), "/", Me.ComboBoxY1.Text, " ", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 7).Substring(4, 2), ":", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 7).Substring(6, 2), ":", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 7).Substring(8, 2)}
 
-            tTa = System.DateTime.Parse(String.Concat(jqParts))
+            tTa = System.DateTime.Parse(String.Concat(jqParts), System.Globalization.CultureInfo.InvariantCulture)
             LiXiaQian = tTa.AddDays(-18)
             jqParts = New String() {Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 13).Substring(0, 2), "/", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 13).Substring(2, 2), "/", Me.ComboBoxY1.Text, " ", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 13).Substring(4, 2), ":", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 13).Substring(6, 2), ":", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 13).Substring(8, 2)}
 
-            tTa = System.DateTime.Parse(String.Concat(jqParts))
+            tTa = System.DateTime.Parse(String.Concat(jqParts), System.Globalization.CultureInfo.InvariantCulture)
             LiQiuQian = tTa.AddDays(-18)
             jqParts = New String() {Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 19).Substring(0, 2), "/", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 19).Substring(2, 2), "/", Me.ComboBoxY1.Text, " ", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 19).Substring(4, 2), ":", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 19).Substring(6, 2), ":", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 19).Substring(8, 2)}
 
-            tTa = System.DateTime.Parse(String.Concat(jqParts))
+            tTa = System.DateTime.Parse(String.Concat(jqParts), System.Globalization.CultureInfo.InvariantCulture)
             LiDongQian = tTa.AddDays(-18)
             ' Dates before 立春's long-summer window still belong to the previous winter, so they
             ' take the winter column, the same as dates after 立冬.

@@ -27,6 +27,19 @@ Public Class Form1Tests
         Return f.TextBoxY2.Text & " " & f.TextBoxM2.Text & " " & f.TextBoxD2.Text & " " & f.TextBoxT2.Text
     End Function
 
+    ''' <summary>
+    ''' Runs a check under a culture that reads dates day first, as a user's regional setting may.
+    ''' </summary>
+    Private Shared Sub DayFirst(ByVal check As Action)
+        Dim saved = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+        Try
+            check()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = saved
+        End Try
+    End Sub
+
     '----------------------------------------------------------------- one test a job
 
     <Fact>
@@ -45,6 +58,11 @@ Public Class Form1Tests
         Using f = Pick(2024, 1, 1, 13)
             Assert.Equal("癸卯 甲子 甲子 辛未", Pillars(f))
         End Using
+        DayFirst(Sub()
+                     Using f = Pick(2024, 2, 5, 12)
+                         Assert.Equal("甲辰 丙寅 己亥 庚午", Pillars(f))
+                     End Using
+                 End Sub)
     End Sub
 
     <Fact>
@@ -99,6 +117,12 @@ Public Class Form1Tests
             Assert.StartsWith("立春之後", f.TextBoxFourTime.Text)
             Assert.EndsWith("故刺俠谿穴", f.TextBoxFourTime.Text)
         End Using
+        DayFirst(Sub()
+                     Using f = Pick(2024, 2, 5, 12)
+                         f.RadioButtonOneyearFourQuarter.PerformClick()
+                         Assert.StartsWith("立春之後", f.TextBoxFourTime.Text)
+                     End Using
+                 End Sub)
     End Sub
 
     <Fact>
