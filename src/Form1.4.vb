@@ -115,17 +115,17 @@ Partial Public Class Form1
     ''' including that moment, the previous year's stem and branch apply.
     ''' </summary>
     Private Sub year_method_1()
-        Dim currentTime, comboBoxTime As Date
+        Dim currentTime, liChunTime As Date
         Dim jieyearN As Int16
         Dim guinganN As Integer
         currentTime = Nothing
         currentTime = Date.Parse(ComboBoxM1.Text & "/" & ComboBoxD1.Text & "/" & ComboBoxY1.Text & " " & ComboBoxH1.Text & ":" & ComboBoxMin1.Text & ":" & ComboBoxS1.Text, System.Globalization.CultureInfo.InvariantCulture)
-        comboBoxTime = Nothing
+        liChunTime = Nothing
         ' Each jieQi entry is "MMDDhhmmss". The row is year-1900, so the chosen year must fall
         ' inside the table. The date is assembled as month/day/year, so Date.Parse reads it with
         ' the invariant culture, whatever the user's regional setting.
-        comboBoxTime = Date.Parse(jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(0, 2) & "/" & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(2, 2) & "/" & ComboBoxY1.Text & " " & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(4, 2) & ":" & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(6, 2) & ":" & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(8, 2), System.Globalization.CultureInfo.InvariantCulture)
-        If Date.Compare(currentTime, comboBoxTime) > 0 Then
+        liChunTime = Date.Parse(jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(0, 2) & "/" & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(2, 2) & "/" & ComboBoxY1.Text & " " & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(4, 2) & ":" & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(6, 2) & ":" & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(8, 2), System.Globalization.CultureInfo.InvariantCulture)
+        If Date.Compare(currentTime, liChunTime) > 0 Then
             jieyearN = Int16.Parse(ComboBoxY1.Text)
         Else
             jieyearN = Int16.Parse(ComboBoxY1.Text) - 1
@@ -153,13 +153,13 @@ Partial Public Class Form1
         Catch ex As Exception
         End Try
 
-        Dim currentTime, comboBoxTime, TTime As Date
-        TTime = Nothing
+        Dim currentTime, liChunTime, jieqiTime As Date
+        jieqiTime = Nothing
         currentTime = Nothing
         currentTime = Date.Parse(ComboBoxM1.Text & "/" & ComboBoxD1.Text & "/" & ComboBoxY1.Text & " " & ComboBoxH1.Text & ":" & ComboBoxMin1.Text & ":" & ComboBoxS1.Text, System.Globalization.CultureInfo.InvariantCulture)
-        comboBoxTime = Nothing
-        comboBoxTime = Date.Parse(jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(0, 2) & "/" & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(2, 2) & "/" & ComboBoxY1.Text & " " & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(4, 2) & ":" & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(6, 2) & ":" & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(8, 2), System.Globalization.CultureInfo.InvariantCulture)
-        If Date.Compare(currentTime, comboBoxTime) > 0 Then
+        liChunTime = Nothing
+        liChunTime = Date.Parse(jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(0, 2) & "/" & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(2, 2) & "/" & ComboBoxY1.Text & " " & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(4, 2) & ":" & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(6, 2) & ":" & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(8, 2), System.Globalization.CultureInfo.InvariantCulture)
+        If Date.Compare(currentTime, liChunTime) > 0 Then
             jieqiYear = Int16.Parse(ComboBoxY1.Text) - 1900
             jieqiMonth = (Int16.Parse(ComboBoxM1.Text) - 1) * 2 - 1
         Else
@@ -172,9 +172,9 @@ Partial Public Class Form1
         yearJieqiMin = jieQi(jieqiYear, jieqiMonth).Substring(6, 2)
         yearJieqiSec = jieQi(jieqiYear, jieqiMonth).Substring(8, 2)
 
-        TTime = Date.Parse(yearJieqiMonth & "/" & yearJieqiDay & "/" & ComboBoxY1.Text & " " & yearJieqiHour & ":" & yearJieqiMin & ":" & yearJieqiSec, System.Globalization.CultureInfo.InvariantCulture)
+        jieqiTime = Date.Parse(yearJieqiMonth & "/" & yearJieqiDay & "/" & ComboBoxY1.Text & " " & yearJieqiHour & ":" & yearJieqiMin & ":" & yearJieqiSec, System.Globalization.CultureInfo.InvariantCulture)
 
-        If (Date.Compare(currentTime, TTime) > 0) Then
+        If (Date.Compare(currentTime, jieqiTime) > 0) Then
             jieN = Integer.Parse(ComboBoxM1.Text) - 1
         Else
             jieN = Integer.Parse(ComboBoxM1.Text) - 2
@@ -277,13 +277,13 @@ Partial Public Class Form1
         Catch ex As Exception
         End Try
 
-        Dim currentTime, comboBoxTime, TTime As Date
-        TTime = Nothing
+        Dim currentTime, liChunTime, jieqiTime As Date
+        jieqiTime = Nothing
         currentTime = Nothing
         currentTime = Date.Parse(ComboBoxM1.Text & "/" & ComboBoxD1.Text & "/" & ComboBoxY1.Text & " " & ComboBoxH1.Text & ":" & ComboBoxMin1.Text & ":" & ComboBoxS1.Text, System.Globalization.CultureInfo.InvariantCulture)
-        comboBoxTime = Nothing
-        comboBoxTime = Date.Parse(jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(0, 2) & "/" & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(2, 2) & "/" & ComboBoxY1.Text & " " & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(4, 2) & ":" & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(6, 2) & ":" & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(8, 2), System.Globalization.CultureInfo.InvariantCulture)
-        If Date.Compare(currentTime, comboBoxTime) > 0 Then
+        liChunTime = Nothing
+        liChunTime = Date.Parse(jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(0, 2) & "/" & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(2, 2) & "/" & ComboBoxY1.Text & " " & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(4, 2) & ":" & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(6, 2) & ":" & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(8, 2), System.Globalization.CultureInfo.InvariantCulture)
+        If Date.Compare(currentTime, liChunTime) > 0 Then
             jieqiYear = Int16.Parse(ComboBoxY1.Text) - 1900
             jieqiMonth = (Int16.Parse(ComboBoxM1.Text) - 1) * 2 - 1
         Else
@@ -299,11 +299,11 @@ Partial Public Class Form1
         yearJieqiSec = jieQi(jieqiYear, jieqiMonth).Substring(8, 2)
 
 
-        TTime = Date.Parse(yearJieqiMonth & "/" & yearJieqiDay & "/" & ComboBoxY1.Text & " " & yearJieqiHour & ":" & yearJieqiMin & ":" & yearJieqiSec, System.Globalization.CultureInfo.InvariantCulture)
+        jieqiTime = Date.Parse(yearJieqiMonth & "/" & yearJieqiDay & "/" & ComboBoxY1.Text & " " & yearJieqiHour & ":" & yearJieqiMin & ":" & yearJieqiSec, System.Globalization.CultureInfo.InvariantCulture)
 
         ' 2024-03 after the entry gives (24-8) Mod 12 = 4, which is 卯. Before it the result is 3,
         ' which is 寅.
-        If (Date.Compare(currentTime, TTime) > 0) Then
+        If (Date.Compare(currentTime, jieqiTime) > 0) Then
             jieN = (12 + digiyear - (11 - Int16.Parse(ComboBoxM1.Text))) Mod 12
 
         Else
@@ -314,7 +314,7 @@ Partial Public Class Form1
         monthDigiNum = IIf(jieN Mod 12 = 0, 12, jieN Mod 12)
         monthDigi = Digi(jieN Mod 12)
         ' 2024-03 after the entry gives (10+2-8) Mod 10 = 4, which is 丁, so 丁卯.
-        If (Date.Compare(currentTime, TTime) > 0) Then
+        If (Date.Compare(currentTime, jieqiTime) > 0) Then
             jieN = (10 + tenganyear - (11 - Int16.Parse(ComboBoxM1.Text))) Mod 10
         Else
             jieN = (10 + tenganyear - 1 - (11 - Int16.Parse(ComboBoxM1.Text))) Mod 10
@@ -332,7 +332,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub daymethod3()
 
-        Dim gongjia, yugong, hour, getday, newyear, extra As Int16
+        Dim gongjia, yugong, hourday, getday, newyear, extra As Int16
 
         ' January and February count with the previous year, so that 29 February falls at the end
         ' of a counting year.
@@ -377,7 +377,7 @@ Partial Public Class Form1
         Try
             ' From 23:00 the next day's pillar applies, which matches the hour branch turning to 子
             ' at 23.
-            hour = IIf(Int16.Parse(ComboBoxH1.Text) >= 23, Int16.Parse(ComboBoxD1.Text) + 1, Int16.Parse(ComboBoxD1.Text))
+            hourday = IIf(Int16.Parse(ComboBoxH1.Text) >= 23, Int16.Parse(ComboBoxD1.Text) + 1, Int16.Parse(ComboBoxD1.Text))
         Catch ex As Exception
 
         End Try
@@ -385,7 +385,7 @@ Partial Public Class Form1
         ' For example 2024-01-01: (15 + 30 + 6 + 1 + 9) Mod 60 = 1, which is 甲子. 2024-02-01 gives
         ' 32, which is 乙未. The added 60 keeps the sum above 0 after the 30 is taken off, since
         ' Mod keeps the sign.
-        getday = ((((newyear - 1900) * 5) Mod 60) + ((newyear - 1900) \ 4) + gongjia + hour + 9 + 60 - extra) Mod 60
+        getday = ((((newyear - 1900) * 5) Mod 60) + ((newyear - 1900) \ 4) + gongjia + hourday + 9 + 60 - extra) Mod 60
         dayTengunNum = IIf(getday Mod 10 = 0, 10, getday Mod 10)
         dayTengun = Tengun(getday Mod 10)
         dayDigiNum = IIf(getday Mod 12 = 0, 12, getday Mod 12)

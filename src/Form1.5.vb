@@ -143,7 +143,7 @@ Partial Public Class Form1
     ''' within the rows of jieQi.
     ''' </summary>
     Private Sub Time_Combobox()
-        Dim i, min As Short, nMax As Short
+        Dim i, monthIndex As Short, nMax As Short
         Me.ComboBoxY1.Items.Clear()
         Me.ComboBoxY1.Text = Date.Now.Year.ToString
         For i = 1901 To 2070 : Me.ComboBoxY1.Items.Add(i) : Next i
@@ -155,9 +155,9 @@ Partial Public Class Form1
         Me.ComboBoxD1.Items.Clear()
         Me.ComboBoxD1.Text = Date.Now.Day.ToString
 
-        ' min is the 0-based month. 6 and 7 (July and August) both have 31 days.
-        min = CShort(CShort(Me.ComboBoxM1.Text) - 1)
-        Select Case min
+        ' monthIndex counts months from 0. 6 and 7 (July and August) both have 31 days.
+        monthIndex = CShort(CShort(Me.ComboBoxM1.Text) - 1)
+        Select Case monthIndex
             Case 0, 2, 4, 6, 7, 9, 11
                 nMax = 31
             Case 3, 5, 8, 10
@@ -191,9 +191,9 @@ Partial Public Class Form1
     ''' Rebuilds the day list for the new month so that impossible dates cannot be chosen.
     ''' </summary>
     Private Sub ComboBoxM1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxM1.SelectedIndexChanged
-        Dim min, i As Short, nMax As Short
-        min = CShort(CShort(Me.ComboBoxM1.Text) - 1)
-        Select Case min
+        Dim monthIndex, i As Short, nMax As Short
+        monthIndex = CShort(CShort(Me.ComboBoxM1.Text) - 1)
+        Select Case monthIndex
             Case 0, 2, 4, 6, 7, 9, 11
                 nMax = 31
             Case 3, 5, 8, 10
