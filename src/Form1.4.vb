@@ -118,9 +118,7 @@ Partial Public Class Form1
         Dim currentTime, liChunTime As Date
         Dim jieyearN As Int16
         Dim guinganN As Integer
-        currentTime = Nothing
         currentTime = Date.Parse(ComboBoxM1.Text & "/" & ComboBoxD1.Text & "/" & ComboBoxY1.Text & " " & ComboBoxH1.Text & ":" & ComboBoxMin1.Text & ":" & ComboBoxS1.Text, System.Globalization.CultureInfo.InvariantCulture)
-        liChunTime = Nothing
         ' Each jieQi entry is "MMDDhhmmss". The row is year-1900, so the chosen year must fall
         ' inside the table. The date is assembled as month/day/year, so Date.Parse reads it with
         ' the invariant culture, whatever the user's regional setting.
@@ -154,10 +152,7 @@ Partial Public Class Form1
         End Try
 
         Dim currentTime, liChunTime, jieqiTime As Date
-        jieqiTime = Nothing
-        currentTime = Nothing
         currentTime = Date.Parse(ComboBoxM1.Text & "/" & ComboBoxD1.Text & "/" & ComboBoxY1.Text & " " & ComboBoxH1.Text & ":" & ComboBoxMin1.Text & ":" & ComboBoxS1.Text, System.Globalization.CultureInfo.InvariantCulture)
-        liChunTime = Nothing
         liChunTime = Date.Parse(jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(0, 2) & "/" & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(2, 2) & "/" & ComboBoxY1.Text & " " & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(4, 2) & ":" & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(6, 2) & ":" & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(8, 2), System.Globalization.CultureInfo.InvariantCulture)
         If Date.Compare(currentTime, liChunTime) > 0 Then
             jieqiYear = Int16.Parse(ComboBoxY1.Text) - 1900
@@ -179,7 +174,7 @@ Partial Public Class Form1
         Else
             jieN = Integer.Parse(ComboBoxM1.Text) - 2
         End If
-        Select Case jieN - (-1)
+        Select Case jieN + 1
             Case 0
                 monthDigiNum = 11
                 monthDigi = "子"
@@ -226,7 +221,7 @@ Partial Public Class Form1
         End Select
 
         yueguanggi_N = (j * 2 - 1 + jieN) Mod 10
-        Select Case yueguanggi_N - (-2)
+        Select Case yueguanggi_N + 2
             Case 0
                 monthTengun = "庚"
             Case 1
@@ -278,10 +273,7 @@ Partial Public Class Form1
         End Try
 
         Dim currentTime, liChunTime, jieqiTime As Date
-        jieqiTime = Nothing
-        currentTime = Nothing
         currentTime = Date.Parse(ComboBoxM1.Text & "/" & ComboBoxD1.Text & "/" & ComboBoxY1.Text & " " & ComboBoxH1.Text & ":" & ComboBoxMin1.Text & ":" & ComboBoxS1.Text, System.Globalization.CultureInfo.InvariantCulture)
-        liChunTime = Nothing
         liChunTime = Date.Parse(jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(0, 2) & "/" & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(2, 2) & "/" & ComboBoxY1.Text & " " & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(4, 2) & ":" & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(6, 2) & ":" & jieQi(Int16.Parse(ComboBoxY1.Text) - 1900, 1).Substring(8, 2), System.Globalization.CultureInfo.InvariantCulture)
         If Date.Compare(currentTime, liChunTime) > 0 Then
             jieqiYear = Int16.Parse(ComboBoxY1.Text) - 1900

@@ -10,7 +10,7 @@ Partial Public Class Form1
     ''' neither radio button is checked, strFourTime stays Nothing and the box ends up empty.
     ''' </summary>
     Private Sub OneDayfourTime()
-        Dim xDate As System.DateTime, lDate As System.DateTime
+        Dim lDate As System.DateTime
         Dim LiChun As System.DateTime, LiXia As System.DateTime, LiQiu As System.DateTime, LiDong As System.DateTime
         Dim LiChunQian As System.DateTime, LiXiaQian As System.DateTime, LiQiuQian As System.DateTime, LiDongQian As System.DateTime
         Dim strFourTime As String
@@ -47,55 +47,22 @@ Partial Public Class Form1
             End Select
         ElseIf Me.RadioButtonOneyearFourQuarter.Checked = True Then
             '计算理论二十四节气的起始点
-            xDate = New System.DateTime
-            lDate = New System.DateTime
-
             ' This string is month-first, so DateTime.Parse reads it with the invariant culture,
             ' whatever the user's regional setting.
-            Dim dateParts As String() = {Me.ComboBoxM1.Text, "/", Me.ComboBoxD1.Text, "/", Me.ComboBoxY1.Text, " ", Me.ComboBoxH1.Text, ":", Me.ComboBoxMin1.Text, ":", Me.ComboBoxS1.Text}
-
-            lDate = System.DateTime.Parse(String.Concat(dateParts), System.Globalization.CultureInfo.InvariantCulture)
-            LiChun = New System.DateTime
-            LiXia = New System.DateTime
-            LiQiu = New System.DateTime
-            LiDong = New System.DateTime
-            LiChunQian = New System.DateTime
-            LiXiaQian = New System.DateTime
-            LiQiuQian = New System.DateTime
-            LiDongQian = New System.DateTime
+            lDate = System.DateTime.Parse(Me.ComboBoxM1.Text & "/" & Me.ComboBoxD1.Text & "/" & Me.ComboBoxY1.Text & " " & Me.ComboBoxH1.Text & ":" & Me.ComboBoxMin1.Text & ":" & Me.ComboBoxS1.Text, System.Globalization.CultureInfo.InvariantCulture)
 
             ' Year 1901 reads row 1 and 2070 reads row 170, matching the year list built in
             ' Time_Combobox. For example, "0204103000" becomes "02/04/<year> 10:30:00".
-            Dim jqParts As String() = {Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 1).Substring(0, 2), "/", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 1).Substring(2, 2), "/", Me.ComboBoxY1.Text, " ", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 1).Substring(4, 2), ":", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 1).Substring(6, 2), ":", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 1).Substring(8, 2)}
-
-            LiChun = DateTime.Parse(String.Concat(jqParts), System.Globalization.CultureInfo.InvariantCulture)
-            jqParts = New String() {Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 7).Substring(0, 2), "/", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 7).Substring(2, 2), "/", Me.ComboBoxY1.Text, " ", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 7).Substring(4, 2), ":", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 7).Substring(6, 2), ":", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 7).Substring(8, 2)}
-
-            LiXia = DateTime.Parse(String.Concat(jqParts), System.Globalization.CultureInfo.InvariantCulture)
-            jqParts = New String() {Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 13).Substring(0, 2), "/", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 13).Substring(2, 2), "/", Me.ComboBoxY1.Text, " ", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 13).Substring(4, 2), ":", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 13).Substring(6, 2), ":", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 13).Substring(8, 2)}
-
-            LiQiu = DateTime.Parse(String.Concat(jqParts), System.Globalization.CultureInfo.InvariantCulture)
-            jqParts = New String() {Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 19).Substring(0, 2), "/", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 19).Substring(2, 2), "/", Me.ComboBoxY1.Text, " ", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 19).Substring(4, 2), ":", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 19).Substring(6, 2), ":", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 19).Substring(8, 2)}
-
-            LiDong = DateTime.Parse(String.Concat(jqParts), System.Globalization.CultureInfo.InvariantCulture)
-            ' The Qian dates are parsed from the same entries as LiChun to LiDong and moved 18
-            ' days earlier. The 18 days before each season start count as long summer.
-            jqParts = New String() {Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 1).Substring(0, 2), "/", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 1).Substring(2, 2), "/", Me.ComboBoxY1.Text, " ", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 1).Substring(4, 2), ":", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 1).Substring(6, 2), ":", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 1).Substring(8, 2)}
-
-            Dim tTa As System.DateTime = System.DateTime.Parse(String.Concat(jqParts), System.Globalization.CultureInfo.InvariantCulture)
-            LiChunQian = tTa.AddDays(-18)
-            jqParts = New String() {Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 7).Substring(0, 2), "/", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 7).Substring(2, 2), "/", Me.ComboBoxY1.Text, " ", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 7).Substring(4, 2), ":", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 7).Substring(6, 2), ":", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 7).Substring(8, 2)}
-
-            tTa = System.DateTime.Parse(String.Concat(jqParts), System.Globalization.CultureInfo.InvariantCulture)
-            LiXiaQian = tTa.AddDays(-18)
-            jqParts = New String() {Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 13).Substring(0, 2), "/", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 13).Substring(2, 2), "/", Me.ComboBoxY1.Text, " ", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 13).Substring(4, 2), ":", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 13).Substring(6, 2), ":", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 13).Substring(8, 2)}
-
-            tTa = System.DateTime.Parse(String.Concat(jqParts), System.Globalization.CultureInfo.InvariantCulture)
-            LiQiuQian = tTa.AddDays(-18)
-            jqParts = New String() {Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 19).Substring(0, 2), "/", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 19).Substring(2, 2), "/", Me.ComboBoxY1.Text, " ", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 19).Substring(4, 2), ":", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 19).Substring(6, 2), ":", Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 19).Substring(8, 2)}
-
-            tTa = System.DateTime.Parse(String.Concat(jqParts), System.Globalization.CultureInfo.InvariantCulture)
-            LiDongQian = tTa.AddDays(-18)
+            LiChun = DateTime.Parse(Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 1).Substring(0, 2) & "/" & Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 1).Substring(2, 2) & "/" & Me.ComboBoxY1.Text & " " & Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 1).Substring(4, 2) & ":" & Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 1).Substring(6, 2) & ":" & Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 1).Substring(8, 2), System.Globalization.CultureInfo.InvariantCulture)
+            LiXia = DateTime.Parse(Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 7).Substring(0, 2) & "/" & Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 7).Substring(2, 2) & "/" & Me.ComboBoxY1.Text & " " & Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 7).Substring(4, 2) & ":" & Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 7).Substring(6, 2) & ":" & Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 7).Substring(8, 2), System.Globalization.CultureInfo.InvariantCulture)
+            LiQiu = DateTime.Parse(Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 13).Substring(0, 2) & "/" & Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 13).Substring(2, 2) & "/" & Me.ComboBoxY1.Text & " " & Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 13).Substring(4, 2) & ":" & Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 13).Substring(6, 2) & ":" & Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 13).Substring(8, 2), System.Globalization.CultureInfo.InvariantCulture)
+            LiDong = DateTime.Parse(Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 19).Substring(0, 2) & "/" & Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 19).Substring(2, 2) & "/" & Me.ComboBoxY1.Text & " " & Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 19).Substring(4, 2) & ":" & Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 19).Substring(6, 2) & ":" & Me.jieQi(CShort(Me.ComboBoxY1.Text) - 1900, 19).Substring(8, 2), System.Globalization.CultureInfo.InvariantCulture)
+            ' The Qian dates are LiChun to LiDong moved 18 days earlier. The 18 days before each
+            ' season start count as long summer.
+            LiChunQian = LiChun.AddDays(-18)
+            LiXiaQian = LiXia.AddDays(-18)
+            LiQiuQian = LiQiu.AddDays(-18)
+            LiDongQian = LiDong.AddDays(-18)
             ' Dates before 立春's long-summer window still belong to the previous winter, so they
             ' take the winter column, the same as dates after 立冬.
             If lDate < LiChunQian Then
@@ -156,7 +123,7 @@ Partial Public Class Form1
         Me.ComboBoxD1.Text = Date.Now.Day.ToString
 
         ' monthIndex counts months from 0. 6 and 7 (July and August) both have 31 days.
-        monthIndex = CShort(CShort(Me.ComboBoxM1.Text) - 1)
+        monthIndex = CShort(Me.ComboBoxM1.Text) - 1
         Select Case monthIndex
             Case 0, 2, 4, 6, 7, 9, 11
                 nMax = 31
@@ -192,7 +159,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub ComboBoxM1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxM1.SelectedIndexChanged
         Dim monthIndex, i As Short, nMax As Short
-        monthIndex = CShort(CShort(Me.ComboBoxM1.Text) - 1)
+        monthIndex = CShort(Me.ComboBoxM1.Text) - 1
         Select Case monthIndex
             Case 0, 2, 4, 6, 7, 9, 11
                 nMax = 31
