@@ -324,7 +324,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub daymethod3()
 
-        Dim gongjia, yugong, hourday, getday, newyear, extra As Int16
+        Dim gongjia, hourday, getday, newyear, extra As Int16
 
         ' January and February count with the previous year, so that 29 February falls at the end
         ' of a counting year.
